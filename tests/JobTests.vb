@@ -2,7 +2,8 @@
 ' started by its compiler-written Main and clicked through xdotool; the tests of a class run one after another.
 Public Class JobTests
 
-    Private ReadOnly ptExe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pt.exe")
+    Private Shared ReadOnly ptExe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "pt.exe")
+    Private Shared ReadOnly ptFolder As String = Path.GetDirectoryName(ptExe)
 
     <Fact>
     Public Sub StartShowsTheNewFolderBesideTheProgram()
@@ -10,7 +11,7 @@ Public Class JobTests
             Find("xFer2USB")
             Dim label As String = Xdo("getwindowname " & Find(".*logfiles_.*"))
             pt.Kill()
-            Assert.Matches("^" & Text.RegularExpressions.Regex.Escape(Path.GetDirectoryName(ptExe) & "\logfiles_" & Now.ToString("MMddyy") & "_") & "\d{6}$", label)
+            Assert.Matches("^" & Text.RegularExpressions.Regex.Escape(ptFolder & "\logfiles_" & Now.ToString("MMddyy") & "_") & "\d{6}$", label)
         End Using
     End Sub
 
@@ -36,7 +37,7 @@ Public Class JobTests
             File.WriteAllText(Path.Combine(cycles, "cycles.csv"), "1,182")
             File.WriteAllText(Path.Combine(cycles, "maintenance.csv"), "nozzle")
         End If
-        Dim before As String() = Directory.GetDirectories(Path.GetDirectoryName(ptExe), "logfiles_*")
+        Dim before As String() = Directory.GetDirectories(ptFolder, "logfiles_*")
 
         Using pt As Process = StartPt(drive)
             Click("Copy files to specified location")
@@ -44,7 +45,7 @@ Public Class JobTests
             Assert.True(pt.WaitForExit(20000))
         End Using
 
-        Dim made As String = Directory.GetDirectories(Path.GetDirectoryName(ptExe), "logfiles_*").Except(before).Single()
+        Dim made As String = Directory.GetDirectories(ptFolder, "logfiles_*").Except(before).Single()
         Dim copied = Directory.GetFiles(made).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n)
         Assert.Equal(If(withCycleFolder, {"cycles.csv", "maintenance.csv", "process.log"}, {"process.log"}), copied)
         Directory.Delete(made, True)
