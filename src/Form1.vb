@@ -52,12 +52,15 @@ Public Class xfer2usb
 
         ' initialize directory structure and save location
 
+        ' Set when a step fails, so the transfer is reported as partial.
+        Dim failed As Boolean = False
         Try
-            ' CreateDirectory does nothing if the folder already exists. Any failure is swallowed,
-            ' and the copy steps then fail inside their own Try blocks.
+            ' CreateDirectory does nothing if the folder already exists. A failure marks the
+            ' transfer as failed, and the copy steps then fail inside their own Try blocks.
             System.IO.Directory.CreateDirectory(multiSave)
 
         Catch ex As Exception
+            failed = True
         End Try
 
         x = x
@@ -79,13 +82,17 @@ Public Class xfer2usb
             file_name = Dir(drive & "\*.*")
 
             ' Dir returns "" when no more files match. Without hidden or system attributes it
-            ' lists only normal files. A file already present makes File.Copy throw, which ends
-            ' this folder's loop.
+            ' lists only normal files. A file that can't be copied, such as one already present,
+            ' is passed over and marks the transfer as failed.
             While file_name <> ""
                 ' Get each file name.
                 ' Use the source dir and the destination dir 
-                System.IO.File.Copy(drive & "\" & file_name, _
-                 destination & "\" & file_name)
+                Try
+                    System.IO.File.Copy(drive & "\" & file_name, _
+                     destination & "\" & file_name)
+                Catch ex As Exception
+                    failed = True
+                End Try
                 ' get the next file
                 file_name = Dir()
             End While
@@ -107,8 +114,12 @@ Public Class xfer2usb
             While file_name <> ""
                 ' Get each file name.
                 ' Use the source dir and the destination dir 
-                System.IO.File.Copy(drive & "\" & file_name, _
-                 destination & "\" & file_name)
+                Try
+                    System.IO.File.Copy(drive & "\" & file_name, _
+                     destination & "\" & file_name)
+                Catch ex As Exception
+                    failed = True
+                End Try
                 ' get the next file
                 file_name = Dir()
             End While
@@ -122,12 +133,14 @@ Public Class xfer2usb
         Try
             drive = "C:\Program Files\Contoso Coating Works\MVSdataLog.mdb"
             destination = multiSave
+            System.IO.File.Copy(drive, destination & "\MVSdataLog.mdb")
             x = x
+            If failed Then Exit Try
             lblDestination.Text = "...success..."
             Me.Refresh()
             System.Threading.Thread.Sleep(2000)
-            ' End stops the process here, so the lines after this Try run only if this block
-            ' throws.
+            ' End stops the process here, so the lines after this Try run only if a step
+            ' failed or this block throws.
             MsgBox("Transfer Complete.  Click OK and remove your USB drive.")
             End
 

@@ -23,15 +23,19 @@ Public Class JobTests
         End Using
     End Sub
 
+    ' A file already in the new folder can't be copied: the rest still are, and the transfer is reported as partial.
     <Theory>
-    <InlineData(True)>
-    <InlineData(False)>
-    Public Sub CopyTakesEveryFileOfTheLinePcAndEnds(withCycleFolder As Boolean)
+    <InlineData(True, "")>
+    <InlineData(False, "")>
+    <InlineData(True, "cycles.csv")>
+    <InlineData(True, "process.log")>
+    Public Sub CopyTakesEveryFileOfTheLinePcAndEnds(withCycleFolder As Boolean, alreadyThere As String)
         Dim drive As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Dim cycles As String = Path.Combine(drive, "C:", "_Files", "Excel", "WELSAVEX")
         Dim logs As String = Path.Combine(drive, "C:", "Program Files", "Contoso Coating Works", "Logfile")
         Directory.CreateDirectory(logs)
         File.WriteAllText(Path.Combine(logs, "process.log"), "line start")
+        File.WriteAllText(Path.Combine(Path.GetDirectoryName(logs), "MVSdataLog.mdb"), "final data")
         If withCycleFolder Then
             Directory.CreateDirectory(cycles)
             File.WriteAllText(Path.Combine(cycles, "cycles.csv"), "1,182")
@@ -40,14 +44,25 @@ Public Class JobTests
         Dim before As String() = Directory.GetDirectories(ptFolder, "logfiles_*")
 
         Using pt As Process = StartPt(drive)
-            Click("Copy files to specified location")
-            Click("OK")
-            Assert.True(pt.WaitForExit(20000))
+            Try
+                If alreadyThere <> "" Then
+                    Dim label As String = Xdo("getwindowname " & Find(".*logfiles_.*"))
+                    Dim folder As String = Directory.CreateDirectory(Path.Combine(ptFolder, label.Split("\"c).Last())).FullName
+                    File.WriteAllText(Path.Combine(folder, alreadyThere), "earlier")
+                End If
+                Click("Copy files to specified location")
+                Find(If(alreadyThere = "", "...success...", "Sorry!"))
+                Click("OK")
+                If alreadyThere <> "" Then Click("EXIT APPLICATION")
+                Assert.True(pt.WaitForExit(20000))
+            Finally
+                If Not pt.HasExited Then pt.Kill() ' a failing step leaves it open
+            End Try
         End Using
 
         Dim made As String = Directory.GetDirectories(ptFolder, "logfiles_*").Except(before).Single()
-        Dim copied = Directory.GetFiles(made).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n)
-        Assert.Equal(If(withCycleFolder, {"cycles.csv", "maintenance.csv", "process.log"}, {"process.log"}), copied)
+        Dim copied = Directory.GetFiles(made).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n, StringComparer.Ordinal)
+        Assert.Equal(If(withCycleFolder, {"MVSdataLog.mdb", "cycles.csv", "maintenance.csv", "process.log"}, {"MVSdataLog.mdb", "process.log"}), copied)
         Directory.Delete(made, True)
         Directory.Delete(drive, True)
     End Sub
