@@ -45,10 +45,10 @@ Public Class xfer2usb
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        write2diskette()
+        write2usb()
 
     End Sub
-    Public Sub write2diskette()
+    Public Sub write2usb()
 
         ' initialize directory structure and save location
 
@@ -156,7 +156,7 @@ Public Class xfer2usb
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 
-        write2diskette()
+        write2usb()
 
     End Sub
 End Class
