@@ -71,15 +71,15 @@ Public Class xfer2usb
         ' Refresh is needed to paint the status text, since the copy runs on the UI thread.
         Me.Refresh()
         System.Threading.Thread.Sleep(2000)
-        Dim drive As String
+        Dim source As String
         Dim destination As String
         Dim file_name As String
         Try
-            drive = "C:\_Files\Excel\WELSAVEX"
+            source = "C:\_Files\Excel\WELSAVEX"
             destination = multiSave
 
             ' find the first file in the directory
-            file_name = Dir(drive & "\*.*")
+            file_name = Dir(source & "\*.*")
 
             ' Dir returns "" when no more files match. Without hidden or system attributes it
             ' lists only normal files. A file that can't be copied, such as one already present,
@@ -88,7 +88,7 @@ Public Class xfer2usb
                 ' Get each file name.
                 ' Use the source dir and the destination dir 
                 Try
-                    System.IO.File.Copy(drive & "\" & file_name, _
+                    System.IO.File.Copy(source & "\" & file_name, _
                      destination & "\" & file_name)
                 Catch ex As Exception
                     failed = True
@@ -105,17 +105,17 @@ Public Class xfer2usb
         Me.Refresh()
         System.Threading.Thread.Sleep(2000)
         Try
-            drive = "C:\Program Files\Contoso Coating Works\Logfile"
+            source = "C:\Program Files\Contoso Coating Works\Logfile"
             destination = multiSave
 
             ' find the first file in the directory
-            file_name = Dir(drive & "\*.*")
+            file_name = Dir(source & "\*.*")
 
             While file_name <> ""
                 ' Get each file name.
                 ' Use the source dir and the destination dir 
                 Try
-                    System.IO.File.Copy(drive & "\" & file_name, _
+                    System.IO.File.Copy(source & "\" & file_name, _
                      destination & "\" & file_name)
                 Catch ex As Exception
                     failed = True
@@ -131,9 +131,9 @@ Public Class xfer2usb
         System.Threading.Thread.Sleep(2000)
 
         Try
-            drive = "C:\Program Files\Contoso Coating Works\MVSdataLog.mdb"
+            source = "C:\Program Files\Contoso Coating Works\MVSdataLog.mdb"
             destination = multiSave
-            System.IO.File.Copy(drive, destination & "\MVSdataLog.mdb")
+            System.IO.File.Copy(source, destination & "\MVSdataLog.mdb")
             x = x
             If failed Then Exit Try
             lblDestination.Text = "...success..."
